@@ -206,7 +206,7 @@ ErrorHandler:
 
     End Sub
 
-    Private Sub UserControl_Terminate()
+    Private Sub UserControl_Terminate() Handles Me.Disposed
 
         m_helpTexts = Nothing
         m_folderList = Nothing
@@ -287,9 +287,9 @@ ErrorHandler:
 
         ' Any state other than Unchecked is saved as True.
         If chkSaveWanted.CheckState <> 0 Then
-            SaveSetting(YSUtil_GetAppTitle(), "DistListManager", "SaveSetting", CStr(True))
+            SaveSetting(YSUtil_GetAppTitle(), "DistListManager", "SaveWanted", CStr(True))
         Else
-            SaveSetting(YSUtil_GetAppTitle(), "DistListManager", "SaveSetting", CStr(False))
+            SaveSetting(YSUtil_GetAppTitle(), "DistListManager", "SaveWanted", CStr(False))
         End If
 
         ' Reached only if every write succeeded, so a failed Apply still reports the page as
@@ -590,55 +590,63 @@ ErrorHandler:
     End Sub
 
 
-    Private Sub frameMembershipCheck_MouseMove(ByRef Button As Short, ByRef Shift As Short, ByRef X As Single, ByRef Y As Single)
+    Private Sub frameMembershipCheck_MouseMove(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles FrameMembershipCheck.MouseMove
         With FrameMembershipCheck
             HandleMouseMove(.Name)
         End With
     End Sub
 
 
-    Private Sub frameListLimit_MouseMove(ByRef Button As Short, ByRef Shift As Short, ByRef X As Single, ByRef Y As Single)
+    Private Sub frameListLimit_MouseMove(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles FrameListLimit.MouseMove
         With FrameListLimit
             HandleMouseMove(.Name)
         End With
     End Sub
 
 
-    Private Sub frameNamingOptions_MouseMove(ByRef Button As Short, ByRef Shift As Short, ByRef X As Single, ByRef Y As Single)
+    Private Sub frameNamingOptions_MouseMove(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles FrameNamingOptions.MouseMove
         With FrameNamingOptions
             HandleMouseMove(.Name)
         End With
     End Sub
 
 
-    Private Sub frameExcludeNames_MouseMove(ByRef Button As Short, ByRef Shift As Short, ByRef X As Single, ByRef Y As Single)
+    Private Sub frameExcludeNames_MouseMove(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles FrameExcludeNames.MouseMove
         With FrameExcludeNames
             HandleMouseMove(.Name)
         End With
     End Sub
 
 
-    Private Sub frameBackupAndRestore_MouseMove(ByRef Button As Short, ByRef Shift As Short, ByRef X As Single, ByRef Y As Single)
+    Private Sub frameBackupAndRestore_MouseMove(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles FrameBackupAndRestore.MouseMove
         With FrameBackupAndRestore
             HandleMouseMove(.Name)
         End With
     End Sub
 
 
-    Private Sub frameSaveWanted_MouseMove(ByRef Button As Short, ByRef Shift As Short, ByRef X As Single, ByRef Y As Single)
+    Private Sub frameSaveWanted_MouseMove(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles FrameSaveWanted.MouseMove
         With FrameSaveWanted
             HandleMouseMove(.Name)
         End With
     End Sub
 
 
-    Private Sub frameFoldersToCheck_MouseMove(ByRef Button As Short, ByRef Shift As Short, ByRef X As Single, ByRef Y As Single)
+    Private Sub frameFoldersToCheck_MouseMove(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles frameFoldersToCheck.MouseMove
         With frameFoldersToCheck
             HandleMouseMove(.Name)
         End With
     End Sub
 
     Private Sub SetControlsWithLocalStrings()
+        ' Each frame's caption stands at the even key before its help text's key.
+        frameFoldersToCheck.Text = YSUtil_GetHelpForControl(m_langStrings, 0)
+        FrameMembershipCheck.Text = YSUtil_GetHelpForControl(m_langStrings, 2)
+        FrameListLimit.Text = YSUtil_GetHelpForControl(m_langStrings, 4)
+        FrameNamingOptions.Text = YSUtil_GetHelpForControl(m_langStrings, 6)
+        FrameExcludeNames.Text = YSUtil_GetHelpForControl(m_langStrings, 8)
+        FrameBackupAndRestore.Text = YSUtil_GetHelpForControl(m_langStrings, 10)
+        FrameSaveWanted.Text = YSUtil_GetHelpForControl(m_langStrings, 12)
     End Sub
 
     ''' <summary>
@@ -654,7 +662,7 @@ ErrorHandler:
         m_helpTexts.Add(FrameNamingOptions.Name, YSUtil_GetHelpForControl(m_langStrings, 7))
         m_helpTexts.Add(FrameExcludeNames.Name, YSUtil_GetHelpForControl(m_langStrings, 9))
         m_helpTexts.Add(FrameBackupAndRestore.Name, YSUtil_GetHelpForControl(m_langStrings, 11))
-        m_helpTexts.Add(FrameSaveWanted.Name, YSUtil_GetHelpForControl(m_langStrings, 11))
+        m_helpTexts.Add(FrameSaveWanted.Name, YSUtil_GetHelpForControl(m_langStrings, 13))
 
     End Sub
 

@@ -190,6 +190,7 @@ Public Class UC1Tests
         Find(page, "optStoreFullName").Checked = True
         Find(page, "txtListLimit").Text = "250"
         Find(page, "txtExcludeNames").Text = "Ann Smith "
+        Find(page, "chkSaveWanted").CheckState = CheckState.Unchecked
         ClickAnswering(Find(page, "cmdChooseFolder"), Pick("Archive\Old Contacts"))
 
         page.Apply()
@@ -200,6 +201,7 @@ Public Class UC1Tests
         Assert.True(Find(page, "optStoreFullName").Checked)
         Assert.Equal("250", Find(page, "txtListLimit").Text)
         Assert.Equal("Ann Smith", Find(page, "txtExcludeNames").Text)
+        Assert.Equal(CheckState.Unchecked, Find(page, "chkSaveWanted").CheckState)
         Assert.Equal({"Old Contacts"}, Listed(page))
     End Sub
 
@@ -241,6 +243,25 @@ Public Class UC1Tests
         ClickAnswering(Find(page, "cmdBackup"), Sub(dialog) dialog.Close())
 
         Assert.Equal("", Setting("BackedUp"))
+    End Sub
+
+    <Fact>
+    Public Sub MouseOverAFrame_SendsItsHelpOnce_UntilTheHostResetsHelp()
+        Dim page As Object = OpenPage()
+        Dim strings As Dictionary(Of String, String) = Nothing
+        Dim moveOver As Action(Of String) = Sub(frame) GetType(Control).GetMethod("OnMouseMove", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Find(page, frame), {New MouseEventArgs(MouseButtons.None, 0, 5, 5, 0)})
+        YSUtil_LoadLanguageStrings(strings, "DistListManager")
+        m_host.HotHelp.Clear()
+
+        moveOver("FrameSaveWanted")
+        moveOver("FrameSaveWanted")
+        Assert.Equal({strings("13")}, m_host.HotHelp)
+        moveOver("FrameBackupAndRestore")
+        Assert.Equal(strings("11"), m_host.HotHelp.Last())
+
+        Assert.Equal("ok", page.SendPropMessage("ResetHelpText", ""))
+        moveOver("FrameBackupAndRestore")
+        Assert.Equal(3, m_host.HotHelp.Count)
     End Sub
 
     <Fact>
