@@ -14,9 +14,13 @@ Namespace Global.ElnetoShared
         ''' Gives the page's tab pages and panels the page's own background colour.
         ''' </summary>
         Public Sub YSUtil_SetTheme(ByVal thePage As Control)
-            For Each child As Control In thePage.Controls
-                If TypeOf child Is Panel Then child.BackColor = thePage.BackColor
-                YSUtil_SetTheme(child)
+            SetPanelsBackColor(thePage, thePage.BackColor)
+        End Sub
+
+        Private Sub SetPanelsBackColor(ByVal parent As Control, ByVal color As Color)
+            For Each child As Control In parent.Controls
+                If TypeOf child Is Panel Then child.BackColor = color
+                SetPanelsBackColor(child, color)
             Next
         End Sub
 
