@@ -18,7 +18,7 @@ Namespace Global.DistListManager.DistListManagerShared
         ''' </summary>
         Public Function PickOutlookFolders(ByVal olApp As Microsoft.Office.Interop.Outlook.Application, ByVal multiFolder As Boolean, ByVal folders As Dictionary(Of String, CFolder), ByVal prompt As String, ByVal caption As String) As Boolean
             Dim found As New List(Of CFolder)
-            Dim folderList As ListBox = If(multiFolder, New CheckedListBox(), New ListBox())
+            Dim folderList As ListBox = If(multiFolder, New CheckedListBox() With {.CheckOnClick = True}, New ListBox())
             Dim buttons As New FlowLayoutPanel()
             Dim okButton As New Button()
             Dim cancelButton As New Button()
