@@ -50,12 +50,12 @@ Namespace Global.DistListManager.DistListManagerShared
                 dialog.Controls.AddRange(New Control() {folderList, New Label() With {.Text = prompt, .Dock = DockStyle.Top, .Height = 34}, buttons})
 
                 If dialog.ShowDialog() <> DialogResult.OK Then Return False
-            End Using
 
-            folders.Clear()
-            For Each index In If(multiFolder, CType(folderList, CheckedListBox).CheckedIndices, CType(folderList.SelectedIndices, IEnumerable))
-                folders(found(index).EntryId & ":" & found(index).StoreId) = found(index)
-            Next
+                folders.Clear()
+                For Each index In If(multiFolder, CType(folderList, CheckedListBox).CheckedIndices, CType(folderList.SelectedIndices, IEnumerable))
+                    folders(found(index).EntryId & ":" & found(index).StoreId) = found(index)
+                Next
+            End Using
             Return True
         End Function
 
