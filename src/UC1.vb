@@ -554,6 +554,7 @@ ErrorHandler:
 ErrorHandler:
         YSUtil_MsgBox("Error occurred.  Reason: " & Err.Description, , ("DistListManager.SaveDistributionList"))
         Err.Clear()
+        FileClose(fileNum)
 
 
     End Sub
