@@ -53,11 +53,6 @@ ErrorHandler:
 
     Private Sub cmdChooseMultiFolder_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdChooseMultiFolder.Click
 
-        Dim folder_name As String
-        Dim folder_entryId As String
-        Dim folder_storeId As String
-        Dim folderSave As CFolder
-
         Dim folderPair As KeyValuePair(Of String, CFolder)
         Dim helper As CExtendedMAPIProperties
 
@@ -74,20 +69,7 @@ ErrorHandler:
             lstFolderList.ClearItems()
 
             For Each folderPair In m_folderList
-
-                folder_entryId = folderPair.Value.EntryId
-                folder_storeId = folderPair.Value.StoreId
-                folder_name = folderPair.Value.Name
-
-                lstFolderList.AddItem(folder_name)
-
-                folderSave = New CFolder
-
-                folderSave.Name = folder_name
-                folderSave.EntryId = folder_entryId
-                folderSave.StoreId = folder_storeId
-
-                folderSave = Nothing
+                lstFolderList.AddItem(folderPair.Value.Name)
             Next
 
 
@@ -104,12 +86,7 @@ ErrorHandler:
 
     Private Sub cmdChooseFolder_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdChooseFolder.Click
 
-        Dim folder_name As String
-        Dim folder_entryId As String
-        Dim folder_storeId As String
-
         Dim folderPair As KeyValuePair(Of String, CFolder)
-        Dim folderSave As CFolder
         Dim helper As CExtendedMAPIProperties
         Dim olApp As Microsoft.Office.Interop.Outlook.Application
 
@@ -124,20 +101,7 @@ ErrorHandler:
             lstFolderList.ClearItems()
 
             For Each folderPair In m_folderList
-
-                folder_entryId = folderPair.Value.EntryId
-                folder_storeId = folderPair.Value.StoreId
-                folder_name = folderPair.Value.Name
-
-                lstFolderList.AddItem(folder_name)
-
-                folderSave = New CFolder
-
-                folderSave.Name = folder_name
-                folderSave.EntryId = folder_entryId
-                folderSave.StoreId = folder_storeId
-
-                folderSave = Nothing
+                lstFolderList.AddItem(folderPair.Value.Name)
             Next
 
             SetDirty()
