@@ -208,7 +208,6 @@ ErrorHandler:
 
     Public Sub Apply() Implements ElnetoInterfaceEngine.IModulePropAPI.Apply
         Dim folderIndex As Integer
-        Dim folderEnum As System.Collections.Generic.Dictionary(Of String, CFolder).Enumerator
         Dim folderPair As KeyValuePair(Of String, CFolder)
 
         If m_folderList IsNot Nothing Then
@@ -217,24 +216,13 @@ ErrorHandler:
             ' read. Entries are numbered from 0 in dictionary enumeration order.
             SaveSetting(YSUtil_GetAppTitle(), "DistListManager", "FolderCount", CStr(m_folderList.Count))
 
-            Try
-                folderEnum = m_folderList.GetEnumerator()
+            For Each folderPair In m_folderList
+                SaveSetting(YSUtil_GetAppTitle(), "DistListManager", "FolderName" & CStr(folderIndex), folderPair.Value.Name)
+                SaveSetting(YSUtil_GetAppTitle(), "DistListManager", "FolderEntryId" & CStr(folderIndex), folderPair.Value.EntryId)
+                SaveSetting(YSUtil_GetAppTitle(), "DistListManager", "FolderStoreId" & CStr(folderIndex), folderPair.Value.StoreId)
 
-
-                Do While folderEnum.MoveNext
-                    folderPair = folderEnum.Current
-                    SaveSetting(YSUtil_GetAppTitle(), "DistListManager", "FolderName" & CStr(folderIndex), folderPair.Value.Name)
-                    SaveSetting(YSUtil_GetAppTitle(), "DistListManager", "FolderEntryId" & CStr(folderIndex), folderPair.Value.EntryId)
-                    SaveSetting(YSUtil_GetAppTitle(), "DistListManager", "FolderStoreId" & CStr(folderIndex), folderPair.Value.StoreId)
-
-                    folderIndex = folderIndex + 1
-                Loop
-
-            Finally
-                ' Apply has no error handler, so any failure here propagates to the host after the
-                ' enumerator is disposed.
-                folderEnum.Dispose()
-            End Try
+                folderIndex = folderIndex + 1
+            Next
         Else
             ' With no dictionary, a count of 0 makes the next load produce an empty folder list.
             SaveSetting(YSUtil_GetAppTitle(), "DistListManager", "FolderCount", CStr(0))
