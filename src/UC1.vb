@@ -225,7 +225,7 @@ ErrorHandler:
             Next
         Else
             ' With no dictionary, a count of 0 makes the next load produce an empty folder list.
-            SaveSetting(YSUtil_GetAppTitle(), "DistListManager", "FolderCount", CStr(0))
+            SaveSetting(YSUtil_GetAppTitle(), "DistListManager", "FolderCount", "0")
 
         End If
 
@@ -238,7 +238,7 @@ ErrorHandler:
         SaveSetting(YSUtil_GetAppTitle(), "DistListManager", "ExcludeNames", Trim(txtExcludeNames.Text))
 
         ' Any state other than Unchecked is saved as True.
-        If chkSaveWanted.CheckState <> 0 Then
+        If chkSaveWanted.CheckState <> System.Windows.Forms.CheckState.Unchecked Then
             SaveSetting(YSUtil_GetAppTitle(), "DistListManager", "SaveWanted", CStr(True))
         Else
             SaveSetting(YSUtil_GetAppTitle(), "DistListManager", "SaveWanted", CStr(False))
@@ -285,7 +285,7 @@ ErrorHandler:
             'reset defaults to do all folders
             SaveSetting(YSUtil_GetAppTitle(), "DistListManager", "MembershipCheck", "1")
             SaveSetting(YSUtil_GetAppTitle(), "DistListManager", "FullNamesWanted", "False")
-            SaveSetting(YSUtil_GetAppTitle(), "DistListManager", "ListLimit", CStr(500))
+            SaveSetting(YSUtil_GetAppTitle(), "DistListManager", "ListLimit", "500")
             olNS = m_host.OutlookApplication.GetNamespace("MAPI")
             If olNS IsNot Nothing Then
                 olFolder = olNS.GetDefaultFolder(Microsoft.Office.Interop.Outlook.OlDefaultFolders.olFolderContacts)
@@ -442,7 +442,7 @@ ErrorHandler:
                 ' indexed from 1.
                 For i = 0 To dlCount - 1
                     dl = dlList.safeItem(i)
-                    dlName = CObj(dl).DLName
+                    dlName = dl.DLName
                     'save text version
                     SaveDistributionList(dl, YSUtil_GetAppDataFolder(False) & "DistLists\" & YSUtil_MakeValidFileName(dlName) & ".txt", True)
                     'save redemption version
