@@ -408,7 +408,7 @@ ErrorHandler:
         Dim dlName As String
 
         Dim path As String
-        Dim ol As Microsoft.Office.Interop.Outlook.NameSpace
+        Dim olNS As Microsoft.Office.Interop.Outlook.NameSpace
         Dim dlList As CDistListItems
 
         On Error GoTo ErrorHandler
@@ -428,13 +428,13 @@ ErrorHandler:
 
             dlList = New CDistListItems()
 
-            ol = m_host.OutlookApplication.GetNamespace("MAPI")
+            olNS = m_host.OutlookApplication.GetNamespace("MAPI")
 
-            If ol IsNot Nothing Then
+            If olNS IsNot Nothing Then
 
                 ' If the namespace is Nothing, dlCount stays 0, the message reports 0 lists, and
                 ' the backup time is still recorded.
-                dlList.Initialize(ol, Nothing, "")
+                dlList.Initialize(olNS, Nothing, "")
 
                 dlCount = dlList.Count()
 
@@ -451,7 +451,7 @@ ErrorHandler:
                 Next
             End If
 
-            ol = Nothing
+            olNS = Nothing
             dlList = Nothing
             System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.Default
             MsgBox("Backup of " & CStr(dlCount) & " distribution lists complete.  Saved to " & YSUtil_GetAppDataFolder(False) & "DistLists\.", MsgBoxStyle.OkOnly, "Distribution List Manager")
